@@ -1,0 +1,123 @@
+Imports UtilidadesNet
+
+Partial Public Class frmCajaRopero
+    Inherits System.Windows.Forms.Form
+
+    Dim cd2965f9587991264464a2c52eaa7cb7d As ColorearNet
+    Private Shared c4c920c32a0a4236fcca610ec869a74c3 As frmCajaRopero
+
+    Public Sub GrabarDetalle_Factura(NumFacReal As Long)
+        Dim Total As Double
+        Dim IVA As Double
+        Dim CuotaIVA As Double
+
+        Total = txtTotal.Text
+        IVA = ID_IVA
+
+
+        Dim strSql As String
+
+        strSql = ""
+        strSql = strSql & Literal_0052(0) & NumFacReal & Literal_0052(1)
+        strSql = strSql & Literal_005C(0) & TipoIVA & Literal_005C(1)
+        strSql = strSql & Literal_005C(2) & VariosTipoIVa & Literal_005C(1)
+        strSql = strSql & Literal_005C(3) & txtCant.Text & Literal_005C(1)
+        strSql = strSql & Literal_005C(4) & txtTotal.Text & Literal_005C(1)
+        strSql = strSql & Literal_005C(5) & 0 & Literal_005C(1)
+        strSql = strSql & Literal_005C(6) & 0 & Literal_005C(1)
+        strSql = strSql & Literal_005C(7) & EsMonederoElectronico & Literal_005C(1)
+        strSql = strSql & Literal_005C(10) & 0 & Literal_005C(1)
+        strSql = strSql & Literal_005C(11) & 0 & Literal_005C(1)
+        strSql = strSql & Literal_005C(12) & 0 & Literal_005C(1)
+        strSql = strSql & Literal_005C(13) & 0 & Literal_005C(1)
+
+        CuotaIVA = Total - (Total / (1 + (IVA / 100)))
+
+
+        strSql = strSql & Literal_005C(14) & FormatNumber(CuotaIVA, 2) & Literal_005C(1)
+        strSql = strSql & Literal_005C(15) & IVA & Literal_005C(1)
+        strSql = strSql & Literal_005C(16) & 0 & Literal_005C(1)
+        strSql = strSql & Literal_005C(17) & 1 & Literal_005C(1)
+
+        strSql = strSql & Literal_005C(21) & c0478ff9b4d2b468be3cb50249c48456f & Literal_005C(1)
+        strSql = strSql & Literal_005C(22) & lbl_Empleado.Text & Literal_005C(1)
+        ConexionBD.Insert_BD_Local(AAARGHHH(1), strSql, "", False, "")
+    End Sub
+
+    '*TECLAS PULSADAS*'
+    Private Sub frmCajaRopero_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        c4c920c32a0a4236fcca610ec869a74c3 = Nothing
+    End Sub
+
+    Private Sub cmdSalir_Click(sender As System.Object, e As System.EventArgs) Handles cmdSalir.Click
+        c4c920c32a0a4236fcca610ec869a74c3 = Nothing
+        Me.Close()
+    End Sub
+
+    Private Sub cmdCambiaPrecio_Click(sender As System.Object, e As System.EventArgs) Handles cmdCambiaPrecio.Click
+        Dim fr As New frmSelEntradas
+        Dim Result As DialogResult
+
+        Result = fr.ShowDialog()
+
+        If Result = Windows.Forms.DialogResult.Cancel Then
+            Me.Close()
+            Exit Sub
+        End If
+
+    End Sub
+
+    Private Sub cmdCierre_Click(sender As System.Object, e As System.EventArgs) Handles cmdCierre.Click
+        Dim fr As New ConteoCierreCaja.frmPrincipal(ServidorBD, UsuarioBD, PassBD, c1f0f05b2cad43004687908cb6a642499)
+        fr.Show()
+
+    End Sub
+    '*FIN TECLAS PULSADAS*#
+
+    Private Sub cmdImpresora_Click(sender As Object, e As EventArgs) Handles cmdImpresora.Click
+        Dim _Impresoras As Impresoras.frmPrincipal
+        _Impresoras = Impresoras.frmPrincipal.Instance(ServidorBD, UsuarioBD, PassBD, cb0bd2ff60802cf34b86b1f16b6823ac1)
+        _Impresoras.Show()
+    End Sub
+
+    Private Sub Check1_CheckedChanged(sender As Object, e As EventArgs) Handles Check1.CheckedChanged
+
+    End Sub
+
+    Private Sub Check3_CheckedChanged(sender As Object, e As EventArgs) Handles Check3.CheckedChanged
+        Dim strSql As String
+        strSql = "update configcajaropero set Precio_Con_Iva = " & Check4.Checked & " where Id = 1;"
+        Dim Registros As Integer
+        Registros = ConexionBD.Update_BD_Local(AAARGHHH(4), strSql, "", False, CStr(AAARGHHH(3) & cb0bd2ff60802cf34b86b1f16b6823ac1 & AAARGHHH(2)), False, "", "", "", -1L)
+    End Sub
+
+    Private Sub Check4_CheckedChanged(sender As Object, e As EventArgs) Handles Check4.CheckedChanged
+        Dim strSql As String
+        strSql = "update configcajaropero set Redondear_Precio_Venta = " & Check3.Checked & " where Id = 1;"
+        Dim Registros As Integer
+        Registros = ConexionBD.Update_BD_Local(AAARGHHH(4), strSql, "", False, CStr(AAARGHHH(3) & cb0bd2ff60802cf34b86b1f16b6823ac1 & AAARGHHH(2)), False, "", "", "", -1L)
+    End Sub
+
+    Private Sub cmdAceptaPercha_Click(sender As Object, e As EventArgs) Handles cmdAceptaPercha.Click
+        frPercha.Visible = False
+        TerminarVenta()
+    End Sub
+
+    Private Sub cmdTerminarVenta_VisibleChanged(sender As Object, e As EventArgs) Handles cmdTerminarVenta.VisibleChanged
+        If cmdTerminarVenta.Visible = True Then
+            Me.tmrResalto.Enabled = True
+        Else
+            Me.tmrResalto.Enabled = False
+        End If
+    End Sub
+
+    Private Sub tmrResalto_Tick(sender As Object, e As EventArgs) Handles tmrResalto.Tick
+        If cmdTerminarVenta.BackColor = cd2965f9587991264464a2c52eaa7cb7d.ObtenerColor_Foco Then
+            cmdTerminarVenta.BackColor = cd2965f9587991264464a2c52eaa7cb7d.ObtenercolorFondoBoton
+        Else
+            cmdTerminarVenta.BackColor = cd2965f9587991264464a2c52eaa7cb7d.ObtenerColor_Foco
+        End If
+
+    End Sub
+
+End Class
