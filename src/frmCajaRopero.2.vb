@@ -20,29 +20,29 @@ Partial Public Class frmCajaRopero
         Call iniciarPrincipal()
         Call leoConfiguracion()
 
-        mcColorNET.ColorearFormulario(Me)
+        colorear.ColorearFormulario(Me)
 
-        frmG.ccaf61f5d1c0b96edb860e11ea896a93d.c010df4054a3440f976116b4e82a67aac.ObtenerDimensiones(mdAnchoForm, mdAltoForm)
-        frmG.ccaf61f5d1c0b96edb860e11ea896a93d.c010df4054a3440f976116b4e82a67aac.CambiarTamaño(Me, Me.Width, Me.Height, mdAnchoForm, mdAltoForm, True)
+        RedimensionarNetTactil.ObtenerDimensiones(mdAnchoForm, mdAltoForm)
+        RedimensionarNetTactil.CambiarTamaño(Me, Me.Width, Me.Height, mdAnchoForm, mdAltoForm, True)
         ' The size after resizing becomes the reference size stored in these fields.
         Me.mdAnchoForm = Me.Width
         mdAltoForm = Me.Height
 
         CambiarIdioma()
 
-        mcColorLetra = mcColorNET.Obtenercolorletra
-        Me.mcColorLetra = mcColorNET.Obtenercolorletra
+        mcColorLetra = colorear.Obtenercolorletra
+        Me.mcColorLetra = colorear.Obtenercolorletra
 
-        Me.color_padre = mcColorNET.ObtenercolorHijo
-        Me.color_resalto = mcColorNET.ObtenerColor_Resalto
-        Me.color_boton = mcColorNET.ObtenercolorFondoBoton
-        color_marcoboton = mcColorNET.ObtenerColor_MarcoBoton
-        color_hijo = mcColorNET.ObtenercolorHijo
-        Me.color_letra = mcColorNET.Obtenercolorletra
-        Me.color_cajatexto = mcColorNET.ObtenercolorTextBox
-        Me.color_foco = mcColorNET.ObtenerColor_Foco
+        Me.color_padre = colorear.ObtenercolorHijo
+        Me.color_resalto = colorear.ObtenerColor_Resalto
+        Me.color_boton = colorear.ObtenercolorFondoBoton
+        color_marcoboton = colorear.ObtenerColor_MarcoBoton
+        color_hijo = colorear.ObtenercolorHijo
+        Me.color_letra = colorear.Obtenercolorletra
+        Me.color_cajatexto = colorear.ObtenercolorTextBox
+        Me.color_foco = colorear.ObtenerColor_Foco
 
-        frmG.ccaf61f5d1c0b96edb860e11ea896a93d.c1515811d15a169657b30afc7882052c1 = mcColorNET.ObtenerColor_MarcoBoton
+        frmG.ccaf61f5d1c0b96edb860e11ea896a93d.c1515811d15a169657b30afc7882052c1 = colorear.ObtenerColor_MarcoBoton
 
     End Sub
 
@@ -51,7 +51,7 @@ Partial Public Class frmCajaRopero
         ' Any value other than "1033", including an empty or unset culture, leads to translation.
         If mculturainicial <> "1033" Then
             frmG.ccaf61f5d1c0b96edb860e11ea896a93d.c6c18eb4ed9f9fd842a667463ed4d3d1a = New UtilidadesNet.IdiomasNet
-            frmG.ccaf61f5d1c0b96edb860e11ea896a93d.c6c18eb4ed9f9fd842a667463ed4d3d1a.TraducirFormulario(frmG.ccaf61f5d1c0b96edb860e11ea896a93d.c16ddb025bab8dd7bed06e7bc6ff5b905, Me)
+            frmG.ccaf61f5d1c0b96edb860e11ea896a93d.c6c18eb4ed9f9fd842a667463ed4d3d1a.TraducirFormulario(ConexionTactil, Me)
         End If
     End Sub
 
@@ -84,11 +84,11 @@ Partial Public Class frmCajaRopero
                 Dim nombre_fichero As String = fichero.FileName
                 If nombre_fichero.Length > 0 Then
                     Dim cad_Conex As String = frmG.c8bc10cb5d25b7161c1a6f181b2f5607a.c2116125bdef47f9f4bdc5304693b00c1(65) + nombre_fichero
-                    frmG.ccaf61f5d1c0b96edb860e11ea896a93d.c16ddb025bab8dd7bed06e7bc6ff5b905 = New OleDbConnection(cad_Conex)
+                    ConexionTactil = New OleDbConnection(cad_Conex)
                     ' Open errors are caught here, so the outer handler only reports errors raised
                     ' while building the connection.
                     Try
-                        frmG.ccaf61f5d1c0b96edb860e11ea896a93d.c16ddb025bab8dd7bed06e7bc6ff5b905.Open()
+                        ConexionTactil.Open()
                     Catch exApertura As Exception
                     End Try
                 End If
@@ -103,11 +103,11 @@ Partial Public Class frmCajaRopero
     Public Function obtenerNombreBD() As String
         Dim nombre_bd As String = ""
         ' Keeps the part of the data source file name before the first separator.
-        nombre_bd = Split(Path.GetFileName(frmG.ccaf61f5d1c0b96edb860e11ea896a93d.c16ddb025bab8dd7bed06e7bc6ff5b905.DataSource), frmG.c8bc10cb5d25b7161c1a6f181b2f5607a.c2116125bdef47f9f4bdc5304693b00c1(475))(0)
+        nombre_bd = Split(Path.GetFileName(ConexionTactil.DataSource), frmG.c8bc10cb5d25b7161c1a6f181b2f5607a.c2116125bdef47f9f4bdc5304693b00c1(475))(0)
         ' For connection strings containing either marker, the Database property replaces the name
         ' taken from the file.
-        If LCase(frmG.ccaf61f5d1c0b96edb860e11ea896a93d.c16ddb025bab8dd7bed06e7bc6ff5b905.ConnectionString).Contains(frmG.c8bc10cb5d25b7161c1a6f181b2f5607a.c2116125bdef47f9f4bdc5304693b00c1(478)) Or LCase(frmG.ccaf61f5d1c0b96edb860e11ea896a93d.c16ddb025bab8dd7bed06e7bc6ff5b905.ConnectionString).Contains(frmG.c8bc10cb5d25b7161c1a6f181b2f5607a.c2116125bdef47f9f4bdc5304693b00c1(487)) Then
-            nombre_bd = frmG.ccaf61f5d1c0b96edb860e11ea896a93d.c16ddb025bab8dd7bed06e7bc6ff5b905.Database
+        If LCase(ConexionTactil.ConnectionString).Contains(frmG.c8bc10cb5d25b7161c1a6f181b2f5607a.c2116125bdef47f9f4bdc5304693b00c1(478)) Or LCase(ConexionTactil.ConnectionString).Contains(frmG.c8bc10cb5d25b7161c1a6f181b2f5607a.c2116125bdef47f9f4bdc5304693b00c1(487)) Then
+            nombre_bd = ConexionTactil.Database
         End If
         ' The name is always returned in upper case.
         obtenerNombreBD = UCase(nombre_bd)
@@ -149,7 +149,7 @@ Partial Public Class frmCajaRopero
         On Error Resume Next
 
         Dim SQLFiguracion As String = frmG.c8bc10cb5d25b7161c1a6f181b2f5607a.c2116125bdef47f9f4bdc5304693b00c1(583)
-        Dim LDataReader As DataTableReader = frmG.ccaf61f5d1c0b96edb860e11ea896a93d.c8c325b12392febcfa2a4701dd2b933cf.ConsultaBD_DataTableReader(SQLFiguracion)
+        Dim LDataReader As DataTableReader = ConexionTactilNet.ConsultaBD_DataTableReader(SQLFiguracion)
 
         If LDataReader.Read Then
 

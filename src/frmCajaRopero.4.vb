@@ -18,6 +18,14 @@ Partial Public Class frmCajaRopero
     Inherits System.Windows.Forms.Form
 
 #Region "Declaraciones"
+    Dim objUtilidades As Utilidades1Net
+    Dim idEmple As Integer
+    ' The text box that the on-screen keypad writes into: the last one that had focus.
+    Dim objTextAct As TextBox
+    Dim listaFormasPago As List(Of Object)
+    Dim FPagoSelecc As String
+    Dim cantTicket As Integer
+    Dim CantTextoTicket As Integer
 
 #End Region
 
@@ -30,8 +38,8 @@ Partial Public Class frmCajaRopero
     ''' </summary>
     Private Sub frmVentas_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
-        AsignarValorVerdadero(objConsulta, valorVerdadero)
-        objUtilidades = New Utilidades1Net(objConsulta, strConex, nombreArqEmpresa, camposEmp, Application.StartupPath)
+        AsignarValorVerdadero(ConexionTactilNet, valorVerdadero)
+        objUtilidades = New Utilidades1Net(ConexionTactilNet, strConex, nombreArqEmpresa, camposEmp, Application.StartupPath)
         ImprimirTicket()
         Call pantallaInicial()
 
@@ -72,7 +80,7 @@ Partial Public Class frmCajaRopero
         CantTextoTicket = 1
 
         Dim strSql = "SELECT * from [TipoVenta] where IncluirEnTicket='" + valorVerdadero + "'"
-        Dim dTableTicket As DataTableReader = objConsulta.ConsultaBD_DataTableReader(strSql)
+        Dim dTableTicket As DataTableReader = ConexionTactilNet.ConsultaBD_DataTableReader(strSql)
         If dTableTicket.Read Then
 
             If dTableTicket.Item("ImprimirTicketCambio") = True Then
@@ -103,7 +111,7 @@ Partial Public Class frmCajaRopero
 
             Dim formCaducado As New Avisos.frmModCaducado(ConcesionConex, strConex, nombreArqEmpresa, tipoLic, IDinstalacion)
             formCaducado.ShowDialog()
-            instancia = Nothing
+            instanciaUnica = Nothing
             Me.Close()
         Else
             Dim Loc As New Point(Me.Left + 4, Me.Top + 24)
@@ -159,7 +167,7 @@ Partial Public Class frmCajaRopero
         Dim colorTemporal As System.Drawing.Color
         Dim contFPagos As Integer = 0
         Dim strsql As String = "select * from FormasdePago where Visible=true order by Prioridad ASC"
-        Dim coleccionDatas As DataTableReader = objConsulta.ConsultaBD_DataTableReader(strsql)
+        Dim coleccionDatas As DataTableReader = ConexionTactilNet.ConsultaBD_DataTableReader(strsql)
         Dim numColor As Integer = 0
         While coleccionDatas.Read
             Dim objF As New FormaPago(coleccionDatas.Item("IDFormaPago").ToString, _
@@ -181,7 +189,7 @@ Partial Public Class frmCajaRopero
             objFPago = CrearObjetoPanel(objF, _
                                        "Objeto_" & c & "_" & objF.Descripcion, _
                                        CStr(IIf(IsDBNull(coleccionDatas.Item("Prioridad")), "", coleccionDatas.Item("Prioridad"))), _
-                                       objColores.ObtenerColor_MarcoBoton, _
+                                       colorear.ObtenerColor_MarcoBoton, _
                                        ObtenerColor_texto, _
                                        colorTemporal, _
                                        "", _
@@ -362,15 +370,30 @@ Partial Public Class frmCajaRopero
     Private Sub txtCodigoInt_GotFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtEntregaCliente.GotFocus, txtCant.GotFocus
         ' Records the field that the on-screen keypad writes into.
         objTextAct = CType(eventSender, TextBox)
-        objTextAct.BackColor = objColores.ObtenerColor_Foco
+        objTextAct.BackColor = colorear.ObtenerColor_Foco
         objTextAct.SelectAll()
     End Sub
     Private Sub txtCodigoInt_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtEntregaCliente.LostFocus
-        eventSender.backColor = objColores.ObtenercolorTextBox
+        eventSender.backColor = colorear.ObtenercolorTextBox
     End Sub
 #End Region
 
 #Region "Comportamiento General"
+
+    ''' <summary>
+    ''' Back to a new sale: quantity empty and focused, total, amount and change cleared, the
+    ''' total, payment and finish hidden. The previous sale's panel stays as it is.
+    ''' </summary>
+    Private Sub pantallaInicial()
+        txtCant.Text = ""
+        txtTotal.Text = ""
+        txtEntregaCliente.Text = ""
+        txtDevolucion.Text = ""
+        frmTotal.Visible = False
+        Panel3.Visible = False
+        cmdTerminarVenta.Visible = False
+        txtCant.Focus()
+    End Sub
 
     'Entrega->texto
     Private Sub txtEntregaCliente_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtEntregaCliente.TextChanged

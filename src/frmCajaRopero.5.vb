@@ -22,7 +22,7 @@ Partial Public Class frmCajaRopero
     Private Sub cmdTerminarVenta_Click(sender As Object, e As EventArgs) Handles cmdTerminarVenta.Click
         ' A False result means the limit is not reached and the sale may go on. A LimiteItems of
         ' -1 only shows a message and closes nothing.
-        If Not cc8c8fe2b5c35619ebf858c34c22de56b.ComprobarLimiteItems(LCase(Me.Name), Date.Now) Then
+        If Not objUtilidades.ComprobarLimiteItems(LCase(Me.Name), Date.Now) Then
             If g.LimiteItems = -1 Then
                 Dim ValorMSGBOX As MsgBoxResult
                 ValorMSGBOX = MsgBox(msg(Idioma, 10), vbInformation, msg(Idioma, 862))
@@ -36,7 +36,7 @@ Partial Public Class frmCajaRopero
                 End If
             End If
         Else
-            Dim nuevoAviso As frmAvisoLimite = New frmAvisoLimite(g.Servidor, g.BaseDatos, g.UsuarioSQL, g.ContraseñaSQL, c1f0f05b2cad43004687908cb6a642499, LCase(Me.Name))
+            Dim nuevoAviso As frmAvisoLimite = New frmAvisoLimite(g.Servidor, g.BaseDatos, g.UsuarioSQL, g.ContraseñaSQL, nombreBDReal, LCase(Me.Name))
             Dim resp As DialogResult
             resp = nuevoAviso.ShowDialog
         End If
@@ -83,13 +83,13 @@ Partial Public Class frmCajaRopero
             ' is set or there is no internet. The flag is cleared, so the send branch below is
             ' skipped.
             If g.TieneAlmacenL Or Not FacturacionElectronicaPV.FuncionesComunes.TieneConexionAInternet() Then
-                Dim con As New FacturacionElectronicaPV.ConexionNet(g.Conexion._conexion)
+                Dim con As New FacturacionElectronicaPV.ConexionNet(ConexionTactilNet._conexion)
                 FacturacionElectronicaPV.FuncionesComunes.PonerEstadoPendiente(con)
                 UsadoFacturaElectronica = False
             End If
         End If
         Dim Impresion As DisenoTicket.Imprimir
-        Impresion = New DisenoTicket.Imprimir(g.Conexion, cb0bd2ff60802cf34b86b1f16b6823ac1, g.utilidades, -1, 1, False)
+        Impresion = New DisenoTicket.Imprimir(ConexionTactilNet, cadenaTactil, objUtilidades, -1, 1, False)
         If Check1.Checked Then
             Impresion.ImpresionResguardo(g.CabeceraEmpresa, g.impresoraTickets, Me.txtPercha.Text, txtCant.Text)
         End If
@@ -107,7 +107,7 @@ Partial Public Class frmCajaRopero
                     frEnviandoTicketBai.Visible = True
                     Label21.Refresh()
                     ProgressBar1.PerformStep()
-                    Dim fc As New FacturacionElectronicaPV.EnviarFacturaPV_R(con, g.impresoraTickets, g.CabeceraEmpresa, NumFacReal, txtEntregaCliente.Text, numrect, g.PrimerPieLote, g.SegundoPieLoteGr, g.utilidades, cb0bd2ff60802cf34b86b1f16b6823ac1, False, 1, Check3.Checked)
+                    Dim fc As New FacturacionElectronicaPV.EnviarFacturaPV_R(con, g.impresoraTickets, g.CabeceraEmpresa, NumFacReal, txtEntregaCliente.Text, numrect, g.PrimerPieLote, g.SegundoPieLoteGr, objUtilidades, cadenaTactil, False, 1, Check3.Checked)
                     fc.Enviar()
                     ProgressBar1.PerformStep()
                     frEnviandoTicketBai.Visible = False
@@ -155,10 +155,10 @@ Partial Public Class frmCajaRopero
         NumAConsultar = "NumFactRealRelacionada"
         sqlRef = "SELECT * FROM ref_factura WHERE nombre_ref = 'NumFactRealRelacionada'"
         Dim dtr As DataTableReader
-        dtr = g.Conexion.ConsultaBD_DataTableReader(sqlRef)
+        dtr = ConexionTactilNet.ConsultaBD_DataTableReader(sqlRef)
         If dtr.Read Then
             NumFacReal = dtr.Item(NumAConsultar)
-            g.Conexion.Update_BD_Local("ref_factura", NumAConsultar + "= '" + CStr(NumFacReal + 1) + "'", "", False, "", False, "", "", "", -1)
+            ConexionTactilNet.Update_BD_Local("ref_factura", NumAConsultar + "= '" + CStr(NumFacReal + 1) + "'", "", False, "", False, "", "", "", -1)
         End If
         dtr.Close()
         Return NumFacReal
@@ -184,9 +184,9 @@ Partial Public Class frmCajaRopero
         ' Implicit conversion from the text box, so non-numeric text throws here.
         TotalComprobante = txtTotal.Text
         SQL = SQL + "'" + Date.Now.ToShortTimeString + "',"
-        SQL = SQL + "'" + CStr(c0478ff9b4d2b468be3cb50249c48456f) + "',"
+        SQL = SQL + "'" + CStr(idEmple) + "',"
         'Almacena el tipo de pago nombre_tipofac,referencia_tipofac,tipo_tipofac,tag_tipofac
-        SQL = SQL + "' + " & Replace(CStr(Me.lblNomFPago.Tag), "'", "''") & "',"
+        SQL = SQL + "'" & Replace(CStr(Me.lblNomFPago.Tag), "'", "''") & "',"
         SQL = SQL + "'" + Date.Now.ToShortTimeString + "',"
 
         ' With a total of 121 and IVA 21 this gives 121 - 100 = 21, stored with two decimals.
@@ -206,7 +206,7 @@ Partial Public Class frmCajaRopero
         SQL = SQL + "'" + CStr(False) + "',"
         SQL = SQL + "'" + CStr(-1) + "'"
         'Grabar cabecera
-        g.Conexion.Insert_BD_Local("factura", SQL, "", False, "")
+        ConexionTactilNet.Insert_BD_Local("factura", SQL, "", False, "")
     End Sub
     ''' <summary>
     ''' The sales day is the calendar date, moved back one day when the shift spans midnight
@@ -224,9 +224,9 @@ Partial Public Class frmCajaRopero
         houractualtime = Date.Now.Hour
 
         ' Quotes in the shift name are doubled to keep the literal intact.
-        Dim sql As String = "SELECT * FROM turno WHERE nombre_turno = '" + Replace(cb0bd2ff60802cf34b86b1f16b6823ac1, "'", "''") + "'"
+        Dim sql As String = "SELECT * FROM turno WHERE nombre_turno = '" + Replace(cadenaTactil, "'", "''") + "'"
         Dim dtr As DataTableReader
-        dtr = g.Conexion.ConsultaBD_DataTableReader(sql)
+        dtr = ConexionTactilNet.ConsultaBD_DataTableReader(sql)
         If dtr.Read Then
             If Not IsDBNull(dtr.Item("hora_apertura")) Then
                 houraperture = CDate(dtr.Item("hora_apertura")).Hour

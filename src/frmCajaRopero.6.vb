@@ -39,18 +39,18 @@ Partial Public Class frmCajaRopero
         strSql = strSql & Literal_005C(16) & 0 & Literal_005C(1)
         strSql = strSql & Literal_005C(17) & 1 & Literal_005C(1)
 
-        strSql = strSql & Literal_005C(21) & c0478ff9b4d2b468be3cb50249c48456f & Literal_005C(1)
+        strSql = strSql & Literal_005C(21) & idEmple & Literal_005C(1)
         strSql = strSql & Literal_005C(22) & lbl_Empleado.Text & Literal_005C(1)
-        ConexionBD.Insert_BD_Local(AAARGHHH(1), strSql, "", False, "")
+        ConexionTactilNet.Insert_BD_Local(AAARGHHH(1), strSql, "", False, "")
     End Sub
 
     '*TECLAS PULSADAS*'
     Private Sub frmCajaRopero_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        c4c920c32a0a4236fcca610ec869a74c3 = Nothing
+        instanciaUnica = Nothing
     End Sub
 
     Private Sub cmdSalir_Click(sender As System.Object, e As System.EventArgs) Handles cmdSalir.Click
-        c4c920c32a0a4236fcca610ec869a74c3 = Nothing
+        instanciaUnica = Nothing
         Me.Close()
     End Sub
 
@@ -68,7 +68,7 @@ Partial Public Class frmCajaRopero
     End Sub
 
     Private Sub cmdCierre_Click(sender As System.Object, e As System.EventArgs) Handles cmdCierre.Click
-        Dim fr As New ConteoCierreCaja.frmPrincipal(ServidorBD, UsuarioBD, PassBD, c1f0f05b2cad43004687908cb6a642499)
+        Dim fr As New ConteoCierreCaja.frmPrincipal(g.Servidor, g.UsuarioSQL, g.ContraseñaSQL, nombreBDReal)
         fr.Show()
 
     End Sub
@@ -76,7 +76,7 @@ Partial Public Class frmCajaRopero
 
     Private Sub cmdImpresora_Click(sender As Object, e As EventArgs) Handles cmdImpresora.Click
         Dim _Impresoras As Impresoras.frmPrincipal
-        _Impresoras = Impresoras.frmPrincipal.Instance(ServidorBD, UsuarioBD, PassBD, cb0bd2ff60802cf34b86b1f16b6823ac1)
+        _Impresoras = Impresoras.frmPrincipal.Instance(g.Servidor, g.UsuarioSQL, g.ContraseñaSQL, cadenaTactil)
         _Impresoras.Show()
     End Sub
 
@@ -88,14 +88,14 @@ Partial Public Class frmCajaRopero
         Dim strSql As String
         strSql = "update configcajaropero set Precio_Con_Iva = " & Check4.Checked & " where Id = 1;"
         Dim Registros As Integer
-        Registros = ConexionBD.Update_BD_Local(AAARGHHH(4), strSql, "", False, CStr(AAARGHHH(3) & cb0bd2ff60802cf34b86b1f16b6823ac1 & AAARGHHH(2)), False, "", "", "", -1L)
+        Registros = ConexionTactilNet.Update_BD_Local(AAARGHHH(4), strSql, "", False, CStr(AAARGHHH(3) & cadenaTactil & AAARGHHH(2)), False, "", "", "", -1L)
     End Sub
 
     Private Sub Check4_CheckedChanged(sender As Object, e As EventArgs) Handles Check4.CheckedChanged
         Dim strSql As String
         strSql = "update configcajaropero set Redondear_Precio_Venta = " & Check3.Checked & " where Id = 1;"
         Dim Registros As Integer
-        Registros = ConexionBD.Update_BD_Local(AAARGHHH(4), strSql, "", False, CStr(AAARGHHH(3) & cb0bd2ff60802cf34b86b1f16b6823ac1 & AAARGHHH(2)), False, "", "", "", -1L)
+        Registros = ConexionTactilNet.Update_BD_Local(AAARGHHH(4), strSql, "", False, CStr(AAARGHHH(3) & cadenaTactil & AAARGHHH(2)), False, "", "", "", -1L)
     End Sub
 
     Private Sub cmdAceptaPercha_Click(sender As Object, e As EventArgs) Handles cmdAceptaPercha.Click
@@ -112,10 +112,10 @@ Partial Public Class frmCajaRopero
     End Sub
 
     Private Sub tmrResalto_Tick(sender As Object, e As EventArgs) Handles tmrResalto.Tick
-        If cmdTerminarVenta.BackColor = cd2965f9587991264464a2c52eaa7cb7d.ObtenerColor_Foco Then
-            cmdTerminarVenta.BackColor = cd2965f9587991264464a2c52eaa7cb7d.ObtenercolorFondoBoton
+        If cmdTerminarVenta.BackColor = colorear.ObtenerColor_Foco Then
+            cmdTerminarVenta.BackColor = colorear.ObtenercolorFondoBoton
         Else
-            cmdTerminarVenta.BackColor = cd2965f9587991264464a2c52eaa7cb7d.ObtenerColor_Foco
+            cmdTerminarVenta.BackColor = colorear.ObtenerColor_Foco
         End If
 
     End Sub

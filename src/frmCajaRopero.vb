@@ -141,6 +141,12 @@ Partial Public Class frmCajaRopero
     Dim numAux2 As Integer
     Dim numAux3 As Integer
 
+    ''' <summary>
+    ''' Builds the screen's controls; runs first in lanzarPrincipal.
+    ''' </summary>
+    Private Sub iniciarPrincipal()
+        InitializeComponent()
+    End Sub
 
 #End Region
 
