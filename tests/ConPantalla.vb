@@ -33,6 +33,8 @@ Public MustInherit Class ConPantalla
         CajaRopero = False
         cambiaPrecio = 0
         g.impresoraTickets = impresora
+        g.TPVFacturacionElectronica = False
+        g.TieneAlmacenL = False
         AddHandler reloj.Tick, Sub() Responder()
         reloj.Start()
     End Sub
@@ -53,6 +55,12 @@ Public MustInherit Class ConPantalla
         Return resultado
     End Function
 
+    Protected Function PrimeraFila(ByVal sql As String) As DataRow
+        Dim tabla As New DataTable
+        tabla.Load(Orden(sql, {}).ExecuteReader())
+        Return tabla.Rows(0)
+    End Function
+
     ''' <summary>Builds the screen with Instance, as the start does, and shows it.</summary>
     Protected Sub Abrir()
         Dim conexion As New OleDbConnection("Data Source=" & base)
@@ -65,6 +73,13 @@ Public MustInherit Class ConPantalla
     ''' <summary>Runs one of the screen's own methods or handlers.</summary>
     Protected Sub Llamar(ByVal nombre As String, ByVal ParamArray argumentos() As Object)
         GetType(frmCajaRopero).GetMethod(nombre, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(pantalla, argumentos)
+    End Sub
+
+    ''' <summary>Types the quantity at this price and accepts it.</summary>
+    Protected Sub Vender(ByVal precio As Double, ByVal cantidad As String)
+        precioProducto = precio
+        pantalla.txtCant.Text = cantidad
+        pantalla.cmdAceptar.PerformClick()
     End Sub
 
     ''' <summary>How the next modal dialogs are answered; by default they are closed.</summary>

@@ -4,12 +4,6 @@ Imports System.IO
 Public Class VentaTests
     Inherits ConPantalla
 
-    Private Sub Vender(ByVal precio As Double, ByVal cantidad As String)
-        precioProducto = precio
-        pantalla.txtCant.Text = cantidad
-        pantalla.cmdAceptar.PerformClick()
-    End Sub
-
     <Fact>
     Public Sub LaCargaMarcaLasOpcionesDelTicketDelPrimerTipoDeVentaIncluido()
         Ejecutar("INSERT INTO TipoVenta VALUES (?, ?, ?, ?)", False, True, True, False)
