@@ -107,7 +107,7 @@ Public MustInherit Class ConPantalla
 
     Public Sub Dispose() Implements IDisposable.Dispose
         reloj.Dispose()
-        If pantalla IsNot Nothing AndAlso Not pantalla.IsDisposed Then pantalla.Close()
+        If pantalla IsNot Nothing AndAlso Not pantalla.IsDisposed Then Llamar("cmdSalir_Click", Nothing, EventArgs.Empty)
         datos.Close()
     End Sub
 End Class
