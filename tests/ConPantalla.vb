@@ -1,7 +1,6 @@
 Imports System.Globalization
 Imports System.IO
 Imports System.Reflection
-Imports Mono.Data.Sqlite
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -16,7 +15,7 @@ Public MustInherit Class ConPantalla
     Protected Shared ReadOnly carpeta As String = Path.Combine(Path.GetTempPath(), "cajaropero-pruebas")
     Protected Shared ReadOnly base As String = Path.Combine(carpeta, "caja.db")
     Protected Shared ReadOnly impresora As String = Path.Combine(carpeta, "impresora.txt")
-    Protected ReadOnly datos As SqliteConnection
+    Protected ReadOnly datos As New OleDbConnection("Data Source=" & base)
     Protected pantalla As frmCajaRopero
     ' The modal dialogs that opened, in order.
     Protected ReadOnly dialogos As New List(Of Form)
@@ -27,7 +26,7 @@ Public MustInherit Class ConPantalla
         Threading.Thread.CurrentThread.CurrentCulture = New CultureInfo("es-ES")
         If Directory.Exists(carpeta) Then Directory.Delete(carpeta, True)
         Directory.CreateDirectory(carpeta)
-        datos = New SqliteConnection("Data Source=" & base)
+        File.Create(base).Dispose()
         datos.Open()
         Ejecutar(File.ReadAllText("CajaRopero.sql"))
         CajaRopero = False
@@ -40,24 +39,16 @@ Public MustInherit Class ConPantalla
     End Sub
 
     Protected Sub Ejecutar(ByVal sql As String, ByVal ParamArray valores() As Object)
-        Orden(sql, valores).ExecuteNonQuery()
+        datos.Comando(sql, valores).ExecuteNonQuery()
     End Sub
 
-    Protected Function Leer(ByVal sql As String, ByVal ParamArray valores() As Object) As Object
-        Return Orden(sql, valores).ExecuteScalar()
-    End Function
-
-    Private Function Orden(ByVal sql As String, ByVal valores() As Object) As SqliteCommand
-        Dim resultado As New SqliteCommand(sql, datos)
-        For Each valor In valores
-            resultado.Parameters.Add(New SqliteParameter With {.Value = valor})
-        Next
-        Return resultado
+    Protected Function Leer(ByVal sql As String) As Object
+        Return datos.Comando(sql).ExecuteScalar()
     End Function
 
     Protected Function PrimeraFila(ByVal sql As String) As DataRow
         Dim tabla As New DataTable
-        tabla.Load(Orden(sql, {}).ExecuteReader())
+        tabla.Load(datos.Comando(sql).ExecuteReader())
         Return tabla.Rows(0)
     End Function
 

@@ -24,22 +24,14 @@ Public Class VentaTests
         Dim letra As New KeyPressEventArgs("a"c)
         Llamar("txtCant_KeyPress", pantalla.txtCant, letra)
         Assert.Equal(Chr(0), letra.KeyChar)
-        precioProducto = 2.5
-        pantalla.txtCant.Text = "3"
-        Llamar("txtCant_KeyPress", pantalla.txtCant, New KeyPressEventArgs(ChrW(13)))
-        Assert.Equal("7,50", pantalla.txtTotal.Text)
-        Assert.Equal("7,50", pantalla.txtEntregaCliente.Text)
-        Assert.True(pantalla.frmTotal.Visible)
-        Assert.True(pantalla.Panel3.Visible)
-    End Sub
-
-    <Fact>
-    Public Sub SinCantidadElTotalEsCeroYNoSeMuestraNadaMas()
-        Abrir()
+        ' With no quantity the total is nought and nothing more shows.
         Vender(2.5, "")
         Assert.Equal("0,00", pantalla.txtTotal.Text)
-        Assert.False(pantalla.frmTotal.Visible)
-        Assert.False(pantalla.Panel3.Visible)
+        Assert.False(pantalla.frmTotal.Visible Or pantalla.Panel3.Visible)
+        pantalla.txtCant.Text = "3"
+        Llamar("txtCant_KeyPress", pantalla.txtCant, New KeyPressEventArgs(ChrW(13)))
+        Assert.Equal({"7,50", "7,50"}, {pantalla.txtTotal.Text, pantalla.txtEntregaCliente.Text})
+        Assert.True(pantalla.frmTotal.Visible And pantalla.Panel3.Visible)
     End Sub
 
     <Fact>
