@@ -8,9 +8,10 @@ Public Class VentaTests
     Public Sub LaCargaMarcaLasOpcionesDelTicketDelPrimerTipoDeVentaIncluido()
         Ejecutar("INSERT INTO TipoVenta VALUES (?, ?, ?, ?)", False, True, True, False)
         Ejecutar("INSERT INTO TipoVenta VALUES (?, ?, ?, ?)", True, True, False, True)
-        Dim errores As New StringWriter
+        Dim errores As New StringWriter, salida = Console.Error
         Console.SetError(errores)
         Abrir()
+        Console.SetError(salida)
         Assert.True(pantalla.Check1.Checked)
         Assert.False(pantalla.Check3.Checked)
         Assert.True(pantalla.Check4.Checked)
