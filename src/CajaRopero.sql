@@ -3,7 +3,7 @@ CREATE TABLE TipoVenta (IncluirEnTicket BOOLEAN, ImprimirTicketCambio BOOLEAN, I
 CREATE TABLE FormasdePago (IDFormaPago INTEGER, Descripcion TEXT, Prioridad INTEGER, ColorTicket INTEGER, Visible BOOLEAN);
 CREATE TABLE ref_factura (nombre_ref TEXT, NumFactRealRelacionada INTEGER);
 CREATE TABLE turno (nombre_turno TEXT, hora_apertura TEXT, hora_cierre TEXT);
-CREATE TABLE factura (NumFactura INTEGER, Fecha, IdCliente, Cobrada, Descuento, Empleado, TipoDocumento, Total, Hora, IdEmpleado, TipoPago, HoraCobro, CuotaIVA, Recargo, Propina, Anulada, NumCaja, DiaVenta, CifEmpresa, Enviada, Impresa);
+CREATE TABLE factura (NumFactura INTEGER, Fecha, IdCliente, Cobrada, Descuento, Empleado, TipoDocumento, Total, Hora, IdEmpleado, TipoPago, HoraCobro, BaseImponible, Recargo, Propina, Anulada, NumCaja, DiaVenta, CifEmpresa, Enviada, Impresa);
 CREATE TABLE configcajaropero (Id INTEGER, Precio_Con_Iva BOOLEAN, Redondear_Precio_Venta BOOLEAN);
 CREATE TABLE Empleados (IdEmpleado INTEGER, Codigo TEXT, Nombre TEXT);
 CREATE TABLE Entradas (Descripcion TEXT, Precio REAL, IVA REAL);

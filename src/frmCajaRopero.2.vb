@@ -85,11 +85,11 @@ Partial Public Class frmCajaRopero
                 If nombre_fichero.Length > 0 Then
                     Dim cad_Conex As String = frmG.c8bc10cb5d25b7161c1a6f181b2f5607a.c2116125bdef47f9f4bdc5304693b00c1(65) + nombre_fichero
                     ConexionTactil = New OleDbConnection(cad_Conex)
-                    ' Open errors are caught here, so the outer handler only reports errors raised
-                    ' while building the connection.
+                    ' Open errors are caught and reported here with the outer handler's message.
                     Try
                         ConexionTactil.Open()
                     Catch exApertura As Exception
+                        MessageBox.Show(frmG.c8bc10cb5d25b7161c1a6f181b2f5607a.c2116125bdef47f9f4bdc5304693b00c1(368) + exApertura.Message)
                     End Try
                 End If
             Catch ex As Exception
@@ -127,17 +127,20 @@ Partial Public Class frmCajaRopero
         ' This method opens its own connection, separate from the shared ones, and closes it at
         ' the end.
         lConexpegas.Open()
-        Dim lConexNet As UtilidadesNet.ConexionNet
-        lConexNet = New UtilidadesNet.ConexionNet(lConexpegas)
+        Try
+            Dim lConexNet As UtilidadesNet.ConexionNet
+            lConexNet = New UtilidadesNet.ConexionNet(lConexpegas)
 
-        Dim lDataReader As DataTableReader
-        lDataReader = lConexNet.ConsultaBD_DataTableReader(frmG.c8bc10cb5d25b7161c1a6f181b2f5607a.c2116125bdef47f9f4bdc5304693b00c1(500))
-        ' Only the first row is read; any further rows are ignored.
-        If lDataReader.Read Then
-            disco = lDataReader(frmG.c8bc10cb5d25b7161c1a6f181b2f5607a.c2116125bdef47f9f4bdc5304693b00c1(561))
-            procesador = lDataReader(frmG.c8bc10cb5d25b7161c1a6f181b2f5607a.c2116125bdef47f9f4bdc5304693b00c1(572))
-        End If
-        lConexpegas.Close()
+            Dim lDataReader As DataTableReader
+            lDataReader = lConexNet.ConsultaBD_DataTableReader(frmG.c8bc10cb5d25b7161c1a6f181b2f5607a.c2116125bdef47f9f4bdc5304693b00c1(500))
+            ' Only the first row is read; any further rows are ignored.
+            If lDataReader.Read Then
+                disco = lDataReader(frmG.c8bc10cb5d25b7161c1a6f181b2f5607a.c2116125bdef47f9f4bdc5304693b00c1(561))
+                procesador = lDataReader(frmG.c8bc10cb5d25b7161c1a6f181b2f5607a.c2116125bdef47f9f4bdc5304693b00c1(572))
+            End If
+        Finally
+            lConexpegas.Close()
+        End Try
 
     End Sub
 

@@ -204,6 +204,7 @@ Partial Public Class frmCajaRopero
             listaFormasPago.Add(objFPago)
             contFPagos += 1
         End While
+        coleccionDatas.Close()
         PanelFormasPago.MostrarLista(listaFormasPago)
 
         If listaFormasPago.Count > 0 Then

@@ -109,6 +109,11 @@ Partial Public Class frmCajaRopero
                     ProgressBar1.PerformStep()
                     Dim fc As New FacturacionElectronicaPV.EnviarFacturaPV_R(con, g.impresoraTickets, g.CabeceraEmpresa, NumFacReal, txtEntregaCliente.Text, numrect, g.PrimerPieLote, g.SegundoPieLoteGr, objUtilidades, cadenaTactil, False, 1, Check3.Checked)
                     fc.Enviar()
+                    If Err.Number <> 0 Then
+                        ' A failed send is handled as one with no connection: pending, and the plain ticket.
+                        FacturacionElectronicaPV.FuncionesComunes.PonerEstadoPendiente(con)
+                        If Check3.Checked Then Impresion.ImprimirTicket(g.impresoraTickets, g.CabeceraEmpresa, NumFacReal, txtEntregaCliente.Text, txtDevolucion.Text, g.PrimerPieLote, g.SegundoPieLoteGr, False, False, False)
+                    End If
                     ProgressBar1.PerformStep()
                     frEnviandoTicketBai.Visible = False
                 Else
@@ -189,8 +194,8 @@ Partial Public Class frmCajaRopero
         SQL = SQL + "'" & Replace(CStr(Me.lblNomFPago.Tag), "'", "''") & "',"
         SQL = SQL + "'" + Date.Now.ToShortTimeString + "',"
 
-        ' With a total of 121 and IVA 21 this gives 121 - 100 = 21, stored with two decimals.
-        BaseImpComprobante = TotalComprobante - (TotalComprobante / (1 + iv / 100))
+        ' With a total of 121 and IVA 21 this gives the taxable base of 100, stored with two decimals.
+        BaseImpComprobante = TotalComprobante / (1 + iv / 100)
 
         SQL = SQL + "'" + FormatNumber(BaseImpComprobante, 2) + "',"
         SQL = SQL + "'" + CStr(0) + "',"
@@ -235,6 +240,7 @@ Partial Public Class frmCajaRopero
                 hourclose = CDate(dtr.Item("hora_cierre")).Hour
             End If
         End If
+        dtr.Close()
         ' When opening is at or before closing, the sales day is always today.
         If houraperture > hourclose Then
             If houractualtime < hourclose Then

@@ -22,7 +22,7 @@ Partial Public Class frmCajaRopero
         strSql = strSql & Literal_005C(0) & TipoIVA & Literal_005C(1)
         strSql = strSql & Literal_005C(2) & VariosTipoIVa & Literal_005C(1)
         strSql = strSql & Literal_005C(3) & txtCant.Text & Literal_005C(1)
-        strSql = strSql & Literal_005C(4) & txtTotal.Text & Literal_005C(1)
+        strSql = strSql & Literal_005C(4) & Total.ToString(Globalization.CultureInfo.InvariantCulture) & Literal_005C(1)
         strSql = strSql & Literal_005C(5) & 0 & Literal_005C(1)
         strSql = strSql & Literal_005C(6) & 0 & Literal_005C(1)
         strSql = strSql & Literal_005C(7) & EsMonederoElectronico & Literal_005C(1)
@@ -34,8 +34,8 @@ Partial Public Class frmCajaRopero
         CuotaIVA = Total - (Total / (1 + (IVA / 100)))
 
 
-        strSql = strSql & Literal_005C(14) & FormatNumber(CuotaIVA, 2) & Literal_005C(1)
-        strSql = strSql & Literal_005C(15) & IVA & Literal_005C(1)
+        strSql = strSql & Literal_005C(14) & CuotaIVA.ToString("0.00", Globalization.CultureInfo.InvariantCulture) & Literal_005C(1)
+        strSql = strSql & Literal_005C(15) & IVA.ToString(Globalization.CultureInfo.InvariantCulture) & Literal_005C(1)
         strSql = strSql & Literal_005C(16) & 0 & Literal_005C(1)
         strSql = strSql & Literal_005C(17) & 1 & Literal_005C(1)
 
@@ -86,14 +86,14 @@ Partial Public Class frmCajaRopero
 
     Private Sub Check3_CheckedChanged(sender As Object, e As EventArgs) Handles Check3.CheckedChanged
         Dim strSql As String
-        strSql = "update configcajaropero set Precio_Con_Iva = " & Check4.Checked & " where Id = 1;"
+        strSql = "update configcajaropero set Precio_Con_Iva = " & Check3.Checked & " where Id = 1;"
         Dim Registros As Integer
         Registros = ConexionTactilNet.Update_BD_Local(AAARGHHH(4), strSql, "", False, CStr(AAARGHHH(3) & cadenaTactil & AAARGHHH(2)), False, "", "", "", -1L)
     End Sub
 
     Private Sub Check4_CheckedChanged(sender As Object, e As EventArgs) Handles Check4.CheckedChanged
         Dim strSql As String
-        strSql = "update configcajaropero set Redondear_Precio_Venta = " & Check3.Checked & " where Id = 1;"
+        strSql = "update configcajaropero set Redondear_Precio_Venta = " & Check4.Checked & " where Id = 1;"
         Dim Registros As Integer
         Registros = ConexionTactilNet.Update_BD_Local(AAARGHHH(4), strSql, "", False, CStr(AAARGHHH(3) & cadenaTactil & AAARGHHH(2)), False, "", "", "", -1L)
     End Sub

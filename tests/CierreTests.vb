@@ -55,9 +55,18 @@ Public Class CierreTests
         pantalla.lblNomFPago.Tag = 2
         pantalla.GrabarCabecera_Factura(57)
         Dim factura = PrimeraFila("SELECT * FROM factura")
-        Assert.Equal({"57", "12-M", "101", "121,00", "7", "2", "21,00", "3", "B12345678"},
-                     {"NumFactura", "Empleado", "TipoDocumento", "Total", "IdEmpleado", "TipoPago", "CuotaIVA", "NumCaja", "CifEmpresa"}.Select(Function(c) factura(c).ToString))
+        Assert.Equal({"57", "12-M", "101", "121,00", "7", "2", "100,00", "3", "B12345678"},
+                     {"NumFactura", "Empleado", "TipoDocumento", "Total", "IdEmpleado", "TipoPago", "BaseImponible", "NumCaja", "CifEmpresa"}.Select(Function(c) factura(c).ToString))
         Assert.Equal(pantalla.AsignarDiaVenta().ToShortDateString, factura("DiaVenta"))
+        ' The detail's figures enter its SQL with a decimal point; its hidden table refuses it.
+        ID_IVA = 10.5
+        Dim errores As New StringWriter, salida = Console.Error
+        Console.SetError(errores)
+        pantalla.GrabarDetalle_Factura(57)
+        Console.SetError(salida)
+        For Each cifra In {Literal_005C(4) & "121", Literal_005C(14) & "11.50", Literal_005C(15) & "10.5"}
+            Assert.Contains(cifra & Literal_005C(1), errores.ToString)
+        Next
     End Sub
 
     <Fact>
@@ -101,7 +110,7 @@ Public Class CierreTests
     End Sub
 
     <Fact>
-    Public Sub LaFacturaElectronicaSeGuardaPendienteSiHayAlmacen()
+    Public Sub LaFacturaElectronicaQuedaPendienteSiHayAlmacenOSiElEnvioFalla()
         g.TPVFacturacionElectronica = True
         g.TieneAlmacenL = True
         g.Servidor = base
@@ -112,5 +121,16 @@ Public Class CierreTests
         Dim electronica = PrimeraFila("SELECT * FROM FacturaElectronica")
         Assert.Equal({1L, 1L, "pendiente"}, electronica.ItemArray)
         Assert.Contains("7,50", File.ReadAllText(impresora))
+
+        ' With a certificate and a network the invoice is sent; here the agency rejects it.
+        g.TieneAlmacenL = False
+        FacturacionElectronicaPV.FuncionesComunes.claveCertificadoTicketbai = "clave"
+        FacturacionElectronicaPV.FuncionesComunes.NombrecertificadoTicketbai = "certificado"
+        Ejecutar("CREATE TRIGGER rechazo BEFORE UPDATE ON FacturaElectronica WHEN NEW.Estado = 'enviada' BEGIN SELECT RAISE(ABORT, 'rechazada'); END")
+        File.Delete(impresora)
+        Vender(2.5, "3")
+        pantalla.CerrarVenta()
+        Assert.Equal("pendiente", Leer("SELECT Estado FROM FacturaElectronica WHERE NumFactura = 2"))
+        Assert.Contains("7,50", Impreso())
     End Sub
 End Class

@@ -34,6 +34,7 @@ Public MustInherit Class ConPantalla
         g.impresoraTickets = impresora
         g.TPVFacturacionElectronica = False
         g.TieneAlmacenL = False
+        FacturacionElectronicaPV.FuncionesComunes.claveCertificadoTicketbai = ""
         AddHandler reloj.Tick, Sub() Responder()
         reloj.Start()
     End Sub

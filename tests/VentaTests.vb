@@ -17,6 +17,15 @@ Public Class VentaTests
         Assert.True(pantalla.Check4.Checked)
         ' The config update that Check4 runs names a hidden table: refused, reported, not thrown.
         Assert.Contains("configcajaropero", errores.ToString)
+        ' Each box stores its own state.
+        Console.SetError(errores)
+        pantalla.Check4.Checked = False
+        pantalla.Check3.Checked = True
+        pantalla.Check3.Checked = False
+        pantalla.Check4.Checked = True
+        Console.SetError(salida)
+        Assert.Contains("Precio_Con_Iva = True", errores.ToString)
+        Assert.Contains("Redondear_Precio_Venta = True", errores.ToString)
     End Sub
 
     <Fact>
