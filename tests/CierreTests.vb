@@ -60,12 +60,9 @@ Public Class CierreTests
         Assert.Equal(pantalla.AsignarDiaVenta().ToShortDateString, factura("DiaVenta"))
         ' The detail's figures enter its SQL with a decimal point; its hidden table refuses it.
         ID_IVA = 10.5
-        Dim errores As New StringWriter, salida = Console.Error
-        Console.SetError(errores)
-        pantalla.GrabarDetalle_Factura(57)
-        Console.SetError(salida)
+        Dim errores = Rechazadas(Sub() pantalla.GrabarDetalle_Factura(57))
         For Each cifra In {Literal_005C(4) & "121", Literal_005C(14) & "11.50", Literal_005C(15) & "10.5"}
-            Assert.Contains(cifra & Literal_005C(1), errores.ToString)
+            Assert.Contains(cifra & Literal_005C(1), errores)
         Next
     End Sub
 
@@ -131,6 +128,6 @@ Public Class CierreTests
         Vender(2.5, "3")
         pantalla.CerrarVenta()
         Assert.Equal("pendiente", Leer("SELECT Estado FROM FacturaElectronica WHERE NumFactura = 2"))
-        Assert.Contains("7,50", Impreso())
+        Assert.Contains("7,50", File.ReadAllText(impresora))
     End Sub
 End Class

@@ -93,8 +93,16 @@ Public MustInherit Class ConPantalla
         CType(lista.AcceptButton, Button).PerformClick()
     End Sub
 
-    Protected Shared Function Impreso() As String
-        Return If(File.Exists(impresora), File.ReadAllText(impresora), "")
+    ''' <summary>The statements the stand-in connection reports as refused while the action runs.</summary>
+    Protected Shared Function Rechazadas(ByVal accion As Action) As String
+        Dim errores As New StringWriter, salida = Console.Error
+        Console.SetError(errores)
+        Try
+            accion()
+        Finally
+            Console.SetError(salida)
+        End Try
+        Return errores.ToString
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>The sale: ticket options, quantity, total, payment methods, change and keypad.</summary>
 Public Class VentaTests
     Inherits ConPantalla
@@ -8,24 +6,21 @@ Public Class VentaTests
     Public Sub LaCargaMarcaLasOpcionesDelTicketDelPrimerTipoDeVentaIncluido()
         Ejecutar("INSERT INTO TipoVenta VALUES (?, ?, ?, ?)", False, True, True, False)
         Ejecutar("INSERT INTO TipoVenta VALUES (?, ?, ?, ?)", True, True, False, True)
-        Dim errores As New StringWriter, salida = Console.Error
-        Console.SetError(errores)
-        Abrir()
-        Console.SetError(salida)
+        Dim errores = Rechazadas(Sub() Abrir())
         Assert.True(pantalla.Check1.Checked)
         Assert.False(pantalla.Check3.Checked)
         Assert.True(pantalla.Check4.Checked)
         ' The config update that Check4 runs names a hidden table: refused, reported, not thrown.
-        Assert.Contains("configcajaropero", errores.ToString)
+        Assert.Contains("configcajaropero", errores)
         ' Each box stores its own state.
-        Console.SetError(errores)
-        pantalla.Check4.Checked = False
-        pantalla.Check3.Checked = True
-        pantalla.Check3.Checked = False
-        pantalla.Check4.Checked = True
-        Console.SetError(salida)
-        Assert.Contains("Precio_Con_Iva = True", errores.ToString)
-        Assert.Contains("Redondear_Precio_Venta = True", errores.ToString)
+        errores = Rechazadas(Sub()
+                                 pantalla.Check4.Checked = False
+                                 pantalla.Check3.Checked = True
+                                 pantalla.Check3.Checked = False
+                                 pantalla.Check4.Checked = True
+                             End Sub)
+        Assert.Contains("Precio_Con_Iva = True", errores)
+        Assert.Contains("Redondear_Precio_Venta = True", errores)
     End Sub
 
     <Fact>
