@@ -7,6 +7,11 @@ Public Module FuncionesGlobalesNet
     Public dicoTactil As String
     Public procTactil As String
     Public RedimensionarNetTactil As UtilidadesNet.RedimensionarNet
+    Public IdiomasNetTactil As UtilidadesNet.IdiomasNet
+    ' The frame colour of the screen's buttons.
+    Public ColorMarcoBoton As Color
+    ' The connection of the reports, made in AbroConexionInformes.
+    Public ConexionInformes As OleDbConnection
     ' How the database writes True, as FuncACCESS.AsignarValorVerdadero finds it.
     Public valorVerdadero As String
     Public strConex As String

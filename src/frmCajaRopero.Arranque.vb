@@ -42,7 +42,7 @@ Partial Public Class frmCajaRopero
         Me.color_cajatexto = colorear.ObtenercolorTextBox
         Me.color_foco = colorear.ObtenerColor_Foco
 
-        frmG.ccaf61f5d1c0b96edb860e11ea896a93d.c1515811d15a169657b30afc7882052c1 = colorear.ObtenerColor_MarcoBoton
+        ColorMarcoBoton = colorear.ObtenerColor_MarcoBoton
 
     End Sub
 
@@ -50,8 +50,8 @@ Partial Public Class frmCajaRopero
     Private Sub CambiarIdioma()
         ' Any value other than "1033", including an empty or unset culture, leads to translation.
         If mculturainicial <> "1033" Then
-            frmG.ccaf61f5d1c0b96edb860e11ea896a93d.c6c18eb4ed9f9fd842a667463ed4d3d1a = New UtilidadesNet.IdiomasNet
-            frmG.ccaf61f5d1c0b96edb860e11ea896a93d.c6c18eb4ed9f9fd842a667463ed4d3d1a.TraducirFormulario(ConexionTactil, Me)
+            IdiomasNetTactil = New UtilidadesNet.IdiomasNet
+            IdiomasNetTactil.TraducirFormulario(ConexionTactil, Me)
         End If
     End Sub
 
@@ -62,7 +62,7 @@ Partial Public Class frmCajaRopero
         Dim cad_Conex As String
         cad_Conex = frmG.c8bc10cb5d25b7161c1a6f181b2f5607a.c2116125bdef47f9f4bdc5304693b00c1(65) + Application.StartupPath + frmG.c8bc10cb5d25b7161c1a6f181b2f5607a.c2116125bdef47f9f4bdc5304693b00c1(158)
 
-        frmG.ccaf61f5d1c0b96edb860e11ea896a93d.c7c674758be26e93c39151a671e758909 = New OleDbConnection(cad_Conex)
+        ConexionInformes = New OleDbConnection(cad_Conex)
 
     End Sub
 

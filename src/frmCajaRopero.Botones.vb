@@ -3,9 +3,6 @@ Imports UtilidadesNet
 Partial Public Class frmCajaRopero
     Inherits System.Windows.Forms.Form
 
-    Dim cd2965f9587991264464a2c52eaa7cb7d As ColorearNet
-    Private Shared c4c920c32a0a4236fcca610ec869a74c3 As frmCajaRopero
-
     Public Sub GrabarDetalle_Factura(NumFacReal As Long)
         Dim Total As Double
         Dim IVA As Double

@@ -4,11 +4,6 @@ Imports Avisos
 Partial Public Class frmCajaRopero
     Inherits System.Windows.Forms.Form
 
-    Private c1f0f05b2cad43004687908cb6a642499 As String
-    Private cb0bd2ff60802cf34b86b1f16b6823ac1 As String
-    Private cc8c8fe2b5c35619ebf858c34c22de56b As Utilidades1Net
-    Private c0478ff9b4d2b468be3cb50249c48456f As Integer
-
     Private Sub txtCant_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtCant.KeyPress
         Dim c1 As ComprobacionesNet
         c1 = New ComprobacionesNet
