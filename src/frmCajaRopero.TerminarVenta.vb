@@ -5,10 +5,10 @@ Partial Public Class frmCajaRopero
     Inherits System.Windows.Forms.Form
 
     Private Sub txtCant_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtCant.KeyPress
-        Dim c1 As ComprobacionesNet
-        c1 = New ComprobacionesNet
+        Dim objComprobaciones As ComprobacionesNet
+        objComprobaciones = New ComprobacionesNet
         ' Enter accepts the quantity. The click handler receives Nothing as its event arguments.
-        e.KeyChar = c1.textoSoloNumeros(e.KeyChar)
+        e.KeyChar = objComprobaciones.textoSoloNumeros(e.KeyChar)
         If e.KeyChar = Convert.ToChar(13) Then
             cmdAceptar_Click(cmdAceptar, Nothing)
 

@@ -36,7 +36,7 @@ Partial Public Class frmCajaRopero
     ''' ImprimirTicket builds its query from valorVerdadero, so that value is set first and
     ''' objUtilidades exists before the screen is prepared.
     ''' </summary>
-    Private Sub frmVentas_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCajaRopero_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
         AsignarValorVerdadero(ConexionTactilNet, valorVerdadero)
         objUtilidades = New Utilidades1Net(ConexionTactilNet, strConex, nombreArqEmpresa, camposEmp, Application.StartupPath)
@@ -106,7 +106,7 @@ Partial Public Class frmCajaRopero
     ''' Handles Shown, so this runs once after the form first appears. If the licence check fails
     ''' the form closes before sign-in. Cancelling sign-in also closes it.
     ''' </summary>
-    Private Sub frPercha_Activated(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub frmCajaRopero_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         If esNecesarioActualizar() = False Then
 
             Dim formCaducado As New Avisos.frmModCaducado(ConcesionConex, strConex, nombreArqEmpresa, tipoLic, IDinstalacion)
@@ -368,13 +368,13 @@ Partial Public Class frmCajaRopero
 
 
     'COMPORTAMIENTO GENERAL
-    Private Sub txtCodigoInt_GotFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtEntregaCliente.GotFocus, txtCant.GotFocus
+    Private Sub cajaTexto_GotFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtEntregaCliente.GotFocus, txtCant.GotFocus
         ' Records the field that the on-screen keypad writes into.
         objTextAct = CType(eventSender, TextBox)
         objTextAct.BackColor = colorear.ObtenerColor_Foco
         objTextAct.SelectAll()
     End Sub
-    Private Sub txtCodigoInt_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtEntregaCliente.LostFocus
+    Private Sub txtEntregaCliente_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtEntregaCliente.LostFocus
         eventSender.backColor = colorear.ObtenercolorTextBox
     End Sub
 #End Region

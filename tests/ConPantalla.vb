@@ -58,7 +58,7 @@ Public MustInherit Class ConPantalla
         Dim conexion As New OleDbConnection("Data Source=" & base)
         conexion.Open()
         pantalla = frmCajaRopero.Instance(conexion, "D", "P", "es")
-        RemoveHandler pantalla.Shown, [Delegate].CreateDelegate(GetType(EventHandler), pantalla, "frPercha_Activated")
+        RemoveHandler pantalla.Shown, [Delegate].CreateDelegate(GetType(EventHandler), pantalla, "frmCajaRopero_Shown")
         pantalla.Show()
     End Sub
 
