@@ -31,7 +31,6 @@ Partial Public Class frmCajaRopero
         CambiarIdioma()
 
         mcColorLetra = colorear.Obtenercolorletra
-        Me.mcColorLetra = colorear.Obtenercolorletra
 
         Me.color_padre = colorear.ObtenercolorHijo
         Me.color_resalto = colorear.ObtenerColor_Resalto

@@ -84,15 +84,13 @@ Partial Public Class frmCajaRopero
     Private Sub Check3_CheckedChanged(sender As Object, e As EventArgs) Handles Check3.CheckedChanged
         Dim strSql As String
         strSql = "update configcajaropero set Precio_Con_Iva = " & Check3.Checked & " where Id = 1;"
-        Dim Registros As Integer
-        Registros = ConexionTactilNet.Update_BD_Local(AAARGHHH(4), strSql, "", False, CStr(AAARGHHH(3) & cadenaTactil & AAARGHHH(2)), False, "", "", "", -1L)
+        ConexionTactilNet.Update_BD_Local(AAARGHHH(4), strSql, "", False, AAARGHHH(3) & cadenaTactil & AAARGHHH(2), False, "", "", "", -1L)
     End Sub
 
     Private Sub Check4_CheckedChanged(sender As Object, e As EventArgs) Handles Check4.CheckedChanged
         Dim strSql As String
         strSql = "update configcajaropero set Redondear_Precio_Venta = " & Check4.Checked & " where Id = 1;"
-        Dim Registros As Integer
-        Registros = ConexionTactilNet.Update_BD_Local(AAARGHHH(4), strSql, "", False, CStr(AAARGHHH(3) & cadenaTactil & AAARGHHH(2)), False, "", "", "", -1L)
+        ConexionTactilNet.Update_BD_Local(AAARGHHH(4), strSql, "", False, AAARGHHH(3) & cadenaTactil & AAARGHHH(2), False, "", "", "", -1L)
     End Sub
 
     Private Sub cmdAceptaPercha_Click(sender As Object, e As EventArgs) Handles cmdAceptaPercha.Click

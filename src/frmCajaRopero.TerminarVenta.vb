@@ -9,7 +9,7 @@ Partial Public Class frmCajaRopero
         objComprobaciones = New ComprobacionesNet
         ' Enter accepts the quantity. The click handler receives Nothing as its event arguments.
         e.KeyChar = objComprobaciones.textoSoloNumeros(e.KeyChar)
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Return) Then
             cmdAceptar_Click(cmdAceptar, Nothing)
 
         End If
@@ -53,8 +53,7 @@ Partial Public Class frmCajaRopero
     End Sub
     Public Sub PidePercha()
         Me.frPercha.Visible = True
-        Dim conFoco As Boolean
-        conFoco = txtPercha.Focus
+        txtPercha.Focus()
     End Sub
     ''' <summary>
     ''' The real invoice number is taken once, before detail and header are saved, so both share it.
@@ -92,8 +91,6 @@ Partial Public Class frmCajaRopero
             If g.TPVFacturacionElectronica And UsadoFacturaElectronica Then
                 Dim con As FacturacionElectronicaPV.ConexionNet
                 con = New FacturacionElectronicaPV.ConexionNet(g.Servidor)
-                Dim numrect As String
-                numrect = txtDevolucion.Text
                 'enviamos la factura a la agencia tributaria
                 On Error Resume Next
                 ' Sending needs no TieneAlmacenL, an internet connection and a non-empty
@@ -102,7 +99,7 @@ Partial Public Class frmCajaRopero
                     frEnviandoTicketBai.Visible = True
                     Label21.Refresh()
                     ProgressBar1.PerformStep()
-                    Dim fc As New FacturacionElectronicaPV.EnviarFacturaPV_R(con, g.impresoraTickets, g.CabeceraEmpresa, NumFacReal, txtEntregaCliente.Text, numrect, g.PrimerPieLote, g.SegundoPieLoteGr, objUtilidades, cadenaTactil, False, 1, Check3.Checked)
+                    Dim fc As New FacturacionElectronicaPV.EnviarFacturaPV_R(con, g.impresoraTickets, g.CabeceraEmpresa, NumFacReal, txtEntregaCliente.Text, txtDevolucion.Text, g.PrimerPieLote, g.SegundoPieLoteGr, objUtilidades, cadenaTactil, False, 1, Check3.Checked)
                     fc.Enviar()
                     If Err.Number <> 0 Then
                         ' A failed send is handled as one with no connection: pending, and the plain ticket.
@@ -165,7 +162,6 @@ Partial Public Class frmCajaRopero
     End Function
     Public Sub GrabarCabecera_Factura(ByVal NumFacReal As Long)
         Dim DiaVentaGrabar As Date
-        Dim iv As Double = g.IVA
         DiaVentaGrabar = AsignarDiaVenta()
         Dim SQL As String
         Dim BaseImpComprobante As Double
@@ -190,7 +186,7 @@ Partial Public Class frmCajaRopero
         SQL = SQL + "'" + Date.Now.ToShortTimeString + "',"
 
         ' With a total of 121 and IVA 21 this gives the taxable base of 100, stored with two decimals.
-        BaseImpComprobante = TotalComprobante / (1 + iv / 100)
+        BaseImpComprobante = TotalComprobante / (1 + g.IVA / 100)
 
         SQL = SQL + "'" + FormatNumber(BaseImpComprobante, 2) + "',"
         SQL = SQL + "'" + CStr(0) + "',"

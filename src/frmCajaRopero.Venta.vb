@@ -64,7 +64,7 @@ Partial Public Class frmCajaRopero
                 Dim loc As New Point(0, 0)
                 Dim tamano As New Size(645, 384)
                 Dim frmAviso As New FacturacionElectronicaPV.frmAvisoTicketbai(ConcesionConex, strConex, nombreArqEmpresa, "", loc, tamano)
-                Dim result As DialogResult = frmAviso.ShowDialog()
+                frmAviso.ShowDialog()
                 ' CajaRopero is turned off whatever the warning dialog returns.
                 CajaRopero = False
             End If
@@ -180,11 +180,11 @@ Partial Public Class frmCajaRopero
             If coleccionDatas.Item("ColorTicket").ToString.Length > 0 Then
                 ' ColorTicket holds an ARGB integer. Alpha is forced to 255 so the button is
                 ' always opaque.
-                colorTemporal = Color.FromArgb(CInt(255), Color.FromArgb(CInt(coleccionDatas.Item("ColorTicket"))))
+                colorTemporal = Color.FromArgb(255, Color.FromArgb(CInt(coleccionDatas.Item("ColorTicket"))))
             Else
                 'sino, se le asigna un color en función de lo que esta primero
                 numColor = contFPagos Mod 4
-                colorTemporal = CType(ListaColoresBotoneFormasPago(numColor), System.Drawing.Color)
+                colorTemporal = ListaColoresBotoneFormasPago(numColor)
             End If
             objFPago = CrearObjetoPanel(objF, _
                                        "Objeto_" & c & "_" & objF.Descripcion, _
@@ -229,15 +229,13 @@ Partial Public Class frmCajaRopero
     End Sub
     Private Sub clickFpago(ByVal Sender As Object, ByVal ObjetoFpago As ObjetoPanel)
 
-        Dim objpanel As New ObjetoPanel
-        objpanel = ObjetoFpago 'cast
         Dim IDFPago As String
         ' A button with no payment method falls back to ID "1" and clears the label.
-        If objpanel.Valor Is Nothing Then
+        If ObjetoFpago.Valor Is Nothing Then
             IDFPago = "1"
             lblNomFPago.Text = ""
         Else
-            Dim objFormapago = CType(objpanel.Valor, FormaPago)
+            Dim objFormapago = CType(ObjetoFpago.Valor, FormaPago)
             IDFPago = objFormapago.idFpago
             lblNomFPago.Text = objFormapago.Descripcion
         End If
@@ -325,10 +323,10 @@ Partial Public Class frmCajaRopero
             'Primero miramos si el elemento pulsado es una tecla normal (numero o letra)
             If bot.Tag.Length > 1 Then
 
-                If bot.Tag = Chr(8) Then 'borrado
-                    codigo_ascii = 8
-                ElseIf bot.Tag = Chr(32) Then 'Espacio
-                    codigo_ascii = 32
+                If bot.Tag = Chr(Keys.Back) Then 'borrado
+                    codigo_ascii = Keys.Back
+                ElseIf bot.Tag = Chr(Keys.Space) Then 'Espacio
+                    codigo_ascii = Keys.Space
                 End If
 
             Else
@@ -350,12 +348,12 @@ Partial Public Class frmCajaRopero
             If objTextAct.ReadOnly = False Then
                 'Sacamos el caracter para meterlo en el texto.
 
-                If codigo_ascii = 8 And Len(objTextAct.Text) > 0 Then
+                If codigo_ascii = Keys.Back And Len(objTextAct.Text) > 0 Then
                     objTextAct.Text = objTextAct.Text.Substring(0, Len(objTextAct.Text) - 1)
                 Else
                     ' Backspace on empty text ends up here and is dropped. Backspace and Enter are
                     ' never added as characters.
-                    If Not codigo_ascii = 8 And Not codigo_ascii = 13 Then
+                    If Not codigo_ascii = Keys.Back And Not codigo_ascii = Keys.Return Then
                         objTextAct.Text = objTextAct.Text & Chr(codigo_ascii)
                     End If
                 End If
