@@ -167,7 +167,7 @@ Namespace UtilidadesNet
 
         ''' <summary>Enter and Backspace always pass.</summary>
         Private Function Pasa(ByVal tecla As Char) As Boolean
-            Return tecla = ChrW(13) OrElse tecla = ChrW(8)
+            Return tecla = ControlChars.Cr OrElse tecla = ControlChars.Back
         End Function
     End Class
 
